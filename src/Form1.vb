@@ -18,20 +18,20 @@ Public Class Form1
     Private Sub btn_start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_start.Click
 
 
-        ' This coverts the minutes or hours into seconds
-        If rad_hour.Checked = True Then
-            rad_min.Checked = False
-            ' Writes the converted seconds back into the textbox, so "2" with Hour checked becomes
-            ' "7200".
-            txt_time.Text = txt_time.Text * 3600
-        ElseIf rad_min.Checked = True Then
-            rad_hour.Checked = False
-            txt_time.Text = txt_time.Text * 60
-        End If
-
         If txt_time.Text = "" Then
             myTime = 0
         Else
+            ' This coverts the minutes or hours into seconds
+            If rad_hour.Checked = True Then
+                rad_min.Checked = False
+                ' Writes the converted seconds back into the textbox, so "2" with Hour checked becomes
+                ' "7200".
+                txt_time.Text = txt_time.Text * 3600
+            ElseIf rad_min.Checked = True Then
+                rad_hour.Checked = False
+                txt_time.Text = txt_time.Text * 60
+            End If
+
             ' The textbox text is parsed as whole seconds, and the timer only starts when it is
             ' not empty.
             myTime = CInt(txt_time.Text)
