@@ -4,6 +4,7 @@
 Public Class JobTests
     Implements IDisposable
 
+    Private letter As String = "C"
     Private drive_form_shown As Boolean
     Private dialogs_closed As New List(Of String)
 
@@ -20,9 +21,7 @@ Public Class JobTests
         Next
     End Sub
 
-    ' Types the letter in frm_drive when it opens and presses OK; closes any message box
-    Private letter As String = "C"
-
+    ' Types the letter in frm_drive when it is open and presses OK; closes any message box
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
             If TypeOf open Is frm_drive AndAlso open.Visible Then
@@ -54,7 +53,6 @@ Public Class JobTests
     Public Sub FirstStart_AsksForTheDrive_AndKeepsTheLetter()
         media_killer.My.Settings.Drive_Letter = ""
         drive_letter = Nothing
-        letter = "C"
 
         Using form As Form1 = OpenForm()
             Assert.True(drive_form_shown)
