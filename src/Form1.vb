@@ -18,22 +18,24 @@ Public Class Form1
     Private Sub btn_start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_start.Click
 
 
-        If txt_time.Text = "" Then
+        If Not IsNumeric(txt_time.Text) Then
             myTime = 0
         Else
             ' This coverts the minutes or hours into seconds
             If rad_hour.Checked = True Then
                 rad_min.Checked = False
                 ' Writes the converted seconds back into the textbox, so "2" with Hour checked becomes
-                ' "7200".
+                ' "7200", and clears Hour so a second Start does not convert them again.
                 txt_time.Text = txt_time.Text * 3600
+                rad_hour.Checked = False
             ElseIf rad_min.Checked = True Then
                 rad_hour.Checked = False
                 txt_time.Text = txt_time.Text * 60
+                rad_min.Checked = False
             End If
 
-            ' The textbox text is parsed as whole seconds, and the timer only starts when it is
-            ' not empty.
+            ' The textbox text is parsed as whole seconds, and the timer only starts when it
+            ' holds a number.
             myTime = CInt(txt_time.Text)
             Timer1.Enabled = True
         End If
@@ -54,14 +56,14 @@ Public Class Form1
 
 
         ' This is the loop that kills the process once the timer reaches 0
-        If myTime = 0 Then
+        If myTime <= 0 Then
 
             ' Kills all processes with the name, including ones not started here.
             For Each pProc As Process In pProcess
                 pProc.Kill()
             Next
 
-            ' Stops the timer after the kill so the countdown does not go below zero.
+            ' Stops the timer after the kill so the countdown ends there.
             Timer1.Enabled = False
 
         End If

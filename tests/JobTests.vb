@@ -121,6 +121,10 @@ Public Class JobTests
 
             form.btn_stop.PerformClick()
             Assert.False(form.Timer1.Enabled)
+            ' Start again after Stop goes on in seconds, without converting them once more
+            form.btn_start.PerformClick()
+            Assert.Equal("7200", form.txt_time.Text)
+            form.btn_stop.PerformClick()
 
             form.txt_time.Text = "3"
             form.rad_min.Checked = True
@@ -131,7 +135,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Start_WithAnEmptyBox_StartsNothing()
+    Public Sub Start_WithAnEmptyOrNonNumericBox_StartsNothing()
         media_killer.My.Settings.Drive_Letter = "C"
 
         Using form As Form1 = OpenForm()
@@ -140,6 +144,11 @@ Public Class JobTests
 
             Assert.False(form.Timer1.Enabled)
             Assert.Equal("", form.txt_time.Text)
+
+            form.rad_hour.Checked = False
+            form.txt_time.Text = "abc"
+            form.btn_start.PerformClick()
+            Assert.False(form.Timer1.Enabled)
         End Using
     End Sub
 End Class
