@@ -79,7 +79,7 @@ Public Class Form1
     ''' <summary>
     ''' Indexes 0 to 3 follow the order of the Items list in the designer.
     ''' </summary>
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_media_player.SelectedIndexChanged
+    Private Sub cmb_media_player_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_media_player.SelectedIndexChanged
 
         ' Start Applications |  Itunes | Winamp | Zune Player | Windows Media Player
 
