@@ -10,7 +10,7 @@ Public Class Form1
 
     ' This locates the name of the media player that is selected on the texbox in the process list when it
     ' is started
-    Dim loaded_process As Object
+    Dim loaded_process As String
 
     ' This creates the process to put the media player load into
     Dim new_process As New Process
@@ -48,7 +48,7 @@ Public Class Form1
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         ' It retrieves all the process under the processes name
-        Dim pProcess() As Process = System.Diagnostics.Process.GetProcessesByName(CType(loaded_process, String))
+        Dim pProcess() As Process = System.Diagnostics.Process.GetProcessesByName(loaded_process)
 
         ' The textbox holds the countdown itself, which drops by one each 1000 ms tick.
         txt_time.Text = myTime - 1
@@ -138,7 +138,7 @@ Public Class Form1
             frm_drive.ShowDialog()
 
         Else
-            drive_letter = My.Settings.Drive_Letter.ToString
+            drive_letter = My.Settings.Drive_Letter
 
         End If
 
